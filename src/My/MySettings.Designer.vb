@@ -41,4 +41,13 @@ Namespace My
                 Return defaultInstance
         End Function
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+        Friend ReadOnly Property Settings() As Global.My.MySettings
+            Get
+                Return Global.My.MySettings.GetInstance()
+            End Get
+        End Property
+    End Module
 End Namespace

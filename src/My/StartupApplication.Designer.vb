@@ -1,6 +1,6 @@
 Namespace My
 
-    Partial Friend Class StartupApplication
+    Partial Friend Class MyApplication
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Public Sub New()
